@@ -1,0 +1,23 @@
+Partial Public Class winFiles
+    Public Sub New()
+
+        ' This call is required by the designer.
+        InitializeComponent()
+
+    End Sub
+
+
+    Private Sub Window_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+        WorkingFolders()
+        ' This lists every .mp4 under TOPROCESSPATH and its subfolders as full paths. GetFiles
+        ' throws if that folder does not exist.
+        Dim MP3List As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles(TOPROCESSPATH,
+                                   FileIO.SearchOption.SearchAllSubDirectories,
+                                   "*.mp4")
+        ListBox1.ItemsSource = MP3List
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As System.Windows.RoutedEventArgs) Handles Button1.Click
+
+    End Sub
+End Class

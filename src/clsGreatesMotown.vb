@@ -1,0 +1,126 @@
+Imports Mp3Downloader.clsAutoFiler
+
+''' <summary>
+''' A fixed list of 100 song entries.
+''' </summary>
+Public Class clsGreatesMotown
+
+    ''' <summary>
+    ''' Builds a new list on every call, so a caller can change the returned list without affecting
+    ''' later calls. The order is fixed and always the same.
+    ''' </summary>
+    Public Function BestMoTown() As List(Of String)
+
+        Dim ListToReturn As New List(Of String)
+        ' Each entry is "Title - Artist". No title or artist contains " - ", so splitting on the
+        ' first " - " always gives exactly two parts.
+        ListToReturn.Add("I Heard It Through The Grapevine - Marvin Gaye")
+        ListToReturn.Add("My Girl - Temptations")
+        ListToReturn.Add("Reach Out I'll Be There - Four Tops")
+        ListToReturn.Add("Where Did Our Love Go? - Supremes")
+        ListToReturn.Add("What's Goin' On? - Marvin Gaye")
+        ListToReturn.Add("Dancing in the Street - Martha & The Vandellas")
+        ListToReturn.Add("I Want You Back - Jackson 5")
+        ListToReturn.Add("Superstition - Stevie Wonder")
+        ListToReturn.Add("Please Mr. Postman - Marvelettes")
+        ListToReturn.Add("My Guy - Mary Wells")
+        ListToReturn.Add("(Love Is Like a) Heat Wave - Martha & The Vandellas")
+        ListToReturn.Add("Do You Love Me? - Contours")
+        ListToReturn.Add("Let's Get It On - Marvin Gaye")
+        ListToReturn.Add("Ain't No Mountain High Enough - Marvin Gaye & Tammi Terrell")
+        ListToReturn.Add("The Tracks of My Tears - Smokey Robinson & The Miracles")
+        ListToReturn.Add("Shotgun - Jr. Walker & The All Stars")
+        ListToReturn.Add("I'll Be There - Jackson 5")
+        ListToReturn.Add("Baby Love - Supremes")
+        ListToReturn.Add("Papa Was a Rollin' Stone - Temptations")
+        ListToReturn.Add("Uptight (Everything's Alright) - Stevie Wonder")
+        ListToReturn.Add("I Can't Help Myself (Sugar Pie Honey Bunch) - Four Tops")
+        ListToReturn.Add("The Tears of a Clown - Smokey Robinson & The Miracles")
+        ListToReturn.Add("Stop! In the Name of Love - Supremes")
+        ListToReturn.Add("You've Really Got a Hold On Me - Miracles")
+        ListToReturn.Add("Just My Imagination (Running Away With Me) - Temptations")
+        ListToReturn.Add("Baby I Need Your Lovin' - Four Tops")
+        ListToReturn.Add("You Are the Sunshine of My Life - Stevie Wonder")
+        ListToReturn.Add("Ain't Nothing Like the Real Thing - Marvin Gaye & Tammi Terrell")
+        ListToReturn.Add("Money (That's What I Want) - Barrett Strong")
+        ListToReturn.Add("Leavin' Here - Eddie Holland")
+        ListToReturn.Add("Shop Around - Miracles")
+        ListToReturn.Add("You Keep Me Hangin' On - Supremes")
+        ListToReturn.Add("You Can't Hurry Love - Supremes")
+        ListToReturn.Add("Endless Love - Lionel Richie & Diana Ross")
+        ListToReturn.Add("Signed, Sealed, Delivered - Stevie Wonder")
+        ListToReturn.Add("Ooo Baby Baby - Miracles")
+        ListToReturn.Add("Nowhere To Run - Martha & The Vandellas")
+        ListToReturn.Add("It Takes Two - Marvin Gaye & Kim Weston")
+        ListToReturn.Add("War - Edwin Starr")
+        ListToReturn.Add("I Second That Emotion - Smokey Robinson & The Miracles")
+        ListToReturn.Add("Super Freak Part I - Rick James")
+        ListToReturn.Add("Living For the City - Stevie Wonder")
+        ' The same song as the first entry, by a different artist and written with a lowercase
+        ' "the". The entries are different strings, so neither an exact nor a case-insensitive
+        ' comparison treats them as duplicates.
+        ListToReturn.Add("I Heard It Through the Grapevine - Gladys Knight & The Pips")
+        ListToReturn.Add("Higher Ground - Stevie Wonder")
+        ListToReturn.Add("Ain't Too Proud To Beg - Temptations")
+        ListToReturn.Add("I Can't Get Next To You - Temptations")
+        ListToReturn.Add("Cloud Nine - Temptations")
+        ListToReturn.Add("Ball of Confusion (That's What the World Is Today) - Temptations")
+        ListToReturn.Add("Smiling Faces Sometimes - Undisputed Truth")
+        ListToReturn.Add("This Old Heart of Mine (Is Weak For You) - Isley Brothers")
+        ListToReturn.Add("What Becomes of the Brokenhearted? - Jimmy Ruffin")
+        ListToReturn.Add("Inner City Blues (Makes Me Wanna Holler) - Marvin Gaye")
+        ListToReturn.Add("Mercy Mercy Me (The Ecology) - Marvin Gaye")
+        ListToReturn.Add("Playboy - Marvelettes")
+        ListToReturn.Add("Jimmy Mack - Martha & The Vandellas")
+        ListToReturn.Add("Don't Mess With Bill - Marvelettes")
+        ListToReturn.Add("Since I Lost My Baby - Temptations")
+        ListToReturn.Add("Don't Leave Me This Way - Thelma Houston")
+        ListToReturn.Add("All Night Long (All Night) - Lionel Richie")
+        ListToReturn.Add("Going To a Go-Go - Smokey Robinson & The Miracles")
+        ListToReturn.Add("Fingertips Part II - Stevie Wonder")
+        ListToReturn.Add("The One Who Really Loves You - Mary Wells")
+        ListToReturn.Add("Neither One of Us (Wants to Be the First to Say Goodbye) - Gladys Knight & The Pips")
+        ListToReturn.Add("Love Hangover - Diana Ross")
+        ListToReturn.Add("Upside Down (Inside Out) - Diana Ross")
+        ListToReturn.Add("Brick House - Commodores")
+        ListToReturn.Add("I Wish It Would Rain - Temptations")
+        ListToReturn.Add("Beechwood 4-5789 - Marvelettes")
+        ListToReturn.Add("The Hunter Gets Captured By the Game - Marvelettes")
+        ListToReturn.Add("Bernadette - Four Tops")
+        ListToReturn.Add("Somebody's Watching Me - Rockwell")
+        ListToReturn.Add("Hello - Lionel Richie")
+        ListToReturn.Add("It's the Same Old Song - Four Tops")
+        ListToReturn.Add("You've Made Me So Very Happy - Brenda Holloway")
+        ListToReturn.Add("Jamie - Eddie Holland")
+        ListToReturn.Add("Your Precious Love - Marvin Gaye & Tammi Terrell")
+        ListToReturn.Add("Quicksand - Martha & The Vandellas")
+        ListToReturn.Add("Come and Get These Memories - Martha & The Vandellas")
+        ListToReturn.Add("Keep on Truckin' Part I - Eddie Kendricks")
+        ListToReturn.Add("Needle In a Haystack - Velvelettes")
+        ListToReturn.Add("I'm a Roadrunner - Junior Walker & The All-Stars")
+        ListToReturn.Add("ABC - Jackson 5")
+        ListToReturn.Add("I'm Coming Out - Diana Ross")
+        ListToReturn.Add("Give It To Me Baby - Rick James")
+        ListToReturn.Add("Cruisin' - Smokey Robinson")
+        ListToReturn.Add("My Whole World Ended (The Moment You Left Me) - David Ruffin")
+        ListToReturn.Add("Three Times a Lady - Commodores")
+        ' Some entries contain '/', '?' or '&'. Windows does not allow '/' or '?' in file names,
+        ' so any code that makes a path from an entry must replace them.
+        ListToReturn.Add("Heaven Must Have Sent You - Bonnie Pointer/The Elgins")
+        ListToReturn.Add("Let It Whip - Dazz Band")
+        ListToReturn.Add("It's a Shame - Spinners")
+        ListToReturn.Add("Baby I'm For Real - Originals")
+        ListToReturn.Add("The Bells - Originals")
+        ListToReturn.Add("He Was Really Sayin' Somethin' - Velvelettes")
+        ListToReturn.Add("Come To Me - Marv Johnson")
+        ListToReturn.Add("I Need Your Lovin' - Teena Marie")
+        ListToReturn.Add("The Love You Save - Jackson 5")
+        ListToReturn.Add("What Does It Take (To Win Your Love?) - Jr. Walker")
+        ListToReturn.Add("Function At The Junction - Shorty Long")
+        ListToReturn.Add("Does Your Mama Know About Me? - Bobby Taylor & The Vancouvers")
+        ListToReturn.Add("Greetings (This Is Uncle Sam) - Monitors/Valadiers")
+
+        Return ListToReturn
+    End Function
+
+End Class
