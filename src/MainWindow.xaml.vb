@@ -6,6 +6,21 @@ Class MainWindow
     Public WithEvents bwProcessMP3 As New BackgroundWorker
     Public WithEvents bwConvertToMP3 As New BackgroundWorker
 
+    Private Sub Window_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
+        lstQuickPick.ItemsSource = New clsQuickPickSource().QuickPick()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the second list with the list of the quick-pick name picked in the first.
+    ''' </summary>
+    Private Sub lstQuickPick_SelectionChanged(sender As Object, e As SelectionChangedEventArgs) Handles lstQuickPick.SelectionChanged
+        Try
+            lstQuickPickList.ItemsSource = New clsQuickPickSource().QuickPickList(CStr(lstQuickPick.SelectedItem))
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
     Public Sub startBackgroundTask()
     End Sub
 
