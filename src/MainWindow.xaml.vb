@@ -21,6 +21,19 @@ Class MainWindow
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Searches videos for the entry picked in the second list and shows what is found.
+    ''' </summary>
+    Private Sub lstQuickPickList_SelectionChanged(sender As Object, e As SelectionChangedEventArgs) Handles lstQuickPickList.SelectionChanged
+        Try
+            If lstQuickPickList.SelectedItem IsNot Nothing Then
+                lstMusicDisplay.ItemsSource = New clsBingPager().Search(CStr(lstQuickPickList.SelectedItem))
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
     Public Sub startBackgroundTask()
     End Sub
 
