@@ -37,6 +37,26 @@ Class MainWindow
     Public Sub startBackgroundTask()
     End Sub
 
+    ''' <summary>
+    ''' Shows the page of the result picked in lstMusicDisplay, and its preview, which loads when it
+    ''' becomes visible: it is collapsed first, so that a new pick loads while one is shown.
+    ''' </summary>
+    Private Sub lstMusicDisplay_SelectionChanged(sender As Object, e As SelectionChangedEventArgs) Handles lstMusicDisplay.SelectionChanged
+        Try
+            Dim objPicked As Bing = TryCast(lstMusicDisplay.SelectedItem, Bing)
+            If objPicked IsNot Nothing Then
+                SourcePreviewLink = objPicked.URL
+                SourcePreviewTitle = objPicked.Title
+                WebBrowser1.Navigate(New Uri(objPicked.URL))
+                ctlPreview.Visibility = Visibility.Collapsed
+                ctlPreview.Visibility = Visibility.Visible
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
     Public Sub RemoveCtlPreview()
+        ctlPreview.Visibility = Visibility.Collapsed
     End Sub
 End Class
