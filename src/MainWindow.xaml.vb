@@ -34,8 +34,36 @@ Class MainWindow
         End Try
     End Sub
 
+#Region "Download queue"
+    ''' <summary>
+    ''' Fetches the first queued item: bwProcessMP3 downloads it, bwConvertToMP3 then makes the MP3,
+    ''' and the next item starts when the first has left the queue.
+    ''' </summary>
     Public Sub startBackgroundTask()
+        bwProcessMP3.RunWorkerAsync(_DownloadCollection(0).DLURL)
     End Sub
+
+    Private Sub bwProcessMP3_DoWork(sender As Object, e As DoWorkEventArgs) Handles bwProcessMP3.DoWork
+        Dim objGetMP3 As New GetMP3
+        objGetMP3.ProcessInitialLink(CStr(e.Argument))
+    End Sub
+
+    Private Sub bwProcessMP3_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles bwProcessMP3.RunWorkerCompleted
+        bwConvertToMP3.RunWorkerAsync(SourceFileToConvert)
+    End Sub
+
+    Private Sub bwConvertToMP3_DoWork(sender As Object, e As DoWorkEventArgs) Handles bwConvertToMP3.DoWork
+        Dim objConvert As New clsConvertToMP3
+        objConvert.ConvertToMP3(CStr(e.Argument))
+    End Sub
+
+    Private Sub bwConvertToMP3_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles bwConvertToMP3.RunWorkerCompleted
+        _DownloadCollection.RemoveAt(0)
+        If _DownloadCollection.Count > 0 Then
+            startBackgroundTask()
+        End If
+    End Sub
+#End Region
 
     ''' <summary>
     ''' Shows the page of the result picked in lstMusicDisplay, and its preview, which loads when it

@@ -83,7 +83,7 @@ Public Class clsConvertToMP3
                 Dim newnewTime As String
                 newnewTime = Format(Now, "ddmmss")
                 strSourceFileName = strSourceFileName & newnewTime
-                strNewMP3FileName = System.IO.Path.Combine(modWorkingFolders.MP3PATH, strSourceFileName & newnewTime & ".mp3")
+                strNewMP3FileName = System.IO.Path.Combine(modWorkingFolders.MP3PATH, strSourceFileName & ".mp3")
             End If
 
 
@@ -137,7 +137,7 @@ Public Class clsConvertToMP3
             Dim strSourceFileName As String = strFileToConvertMP3
             Dim strSourcePath As String = System.IO.Path.Combine(modWorkingFolders.TOPROCESSPATH, strSourceFileName)
             ' -ss seeks 21 seconds in and -vframes 1 writes a single frame, scaled to 300x300.
-            Dim Dim_Pos As String = " -ss 0:00:21.000 -sameq -vframes 1 -s 300x300 "
+            Dim Dim_Pos As String = " -ss 0:00:21.000 -vframes 1 -s 300x300 "
             Dim strNewJpegFileName As String
             Dim screen As String
 
