@@ -34,6 +34,28 @@ Class MainWindow
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Shows the tag editor in WebBrowser1's place; its close image brings WebBrowser1 back.
+    ''' </summary>
+    Private Sub btnEditMusic_Click(sender As Object, e As RoutedEventArgs) Handles btnEditMusic.Click
+        WebBrowser1.Visibility = Visibility.Hidden
+        ctlEditMusic.Visibility = Visibility.Visible
+    End Sub
+
+    Private Sub btnFiles_Click(sender As Object, e As RoutedEventArgs) Handles btnFiles.Click
+        Try
+            Dim objFiles As New winFiles
+            objFiles.Show()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub btnHelp_Click(sender As Object, e As RoutedEventArgs) Handles btnHelp.Click
+        Dim objHelp As New winHelpWithPaypal
+        objHelp.Show()
+    End Sub
+
 #Region "Download queue"
     ''' <summary>
     ''' Fetches the first queued item: bwProcessMP3 downloads it, bwConvertToMP3 then makes the MP3,

@@ -17,7 +17,16 @@ Partial Public Class winFiles
         ListBox1.ItemsSource = MP3List
     End Sub
 
+    ''' <summary>
+    ''' Plays the file picked in ListBox1.
+    ''' </summary>
     Private Sub Button1_Click(sender As Object, e As System.Windows.RoutedEventArgs) Handles Button1.Click
-
+        Try
+            If ListBox1.SelectedItem IsNot Nothing Then
+                MediaElement1.Source = New Uri(CStr(ListBox1.SelectedItem))
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 End Class
