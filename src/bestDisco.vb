@@ -10,9 +10,7 @@ Public Class bestDisco
     ''' </summary>
     Public Function BestDisco() As List(Of String)
         Dim TrackList As New List(Of String)
-        ' Most entries read "Title - Artist - Year", but some lack a space beside a hyphen and
-        ' some titles hold hyphens of their own, so splitting on " - " does not give three parts
-        ' for every entry.
+        ' Every entry reads "Title - Artist - Year", so splitting on " - " gives three parts.
         TrackList.Add("I Will Survive - Gloria Gaynor - 1978")
         TrackList.Add("Le Freak - Chic - 1978")
         TrackList.Add("Stayin' Alive - Bee Gees - 1977")
@@ -33,7 +31,7 @@ Public Class bestDisco
         TrackList.Add("Do You Wanna Funk - Sylvester - 1982")
         TrackList.Add("Babe We're Gonna Love Tonight - Lime - 1982")
         TrackList.Add("That's The Way I Like It - K.C. & the Sunshine Band - 1975")
-        TrackList.Add("Knock On Wood- Amii Stewart - 1978")
+        TrackList.Add("Knock On Wood - Amii Stewart - 1978")
         TrackList.Add("Night Fever - Bee Gees - 1977")
         TrackList.Add("Last Dance - Donna Summer - 1978")
         TrackList.Add("Don't Leave Me This Way - Thelma Houston - 1976")
@@ -71,7 +69,7 @@ Public Class bestDisco
         TrackList.Add("Wishing On A Star - Rose Royce - 1978")
         TrackList.Add("It Only Takes A Minute - Tavares - 1975")
         TrackList.Add("Soul Makossa - Manu Dibango - 1973")
-        TrackList.Add("Give It To Me Baby - Rick James -1981")
+        TrackList.Add("Give It To Me Baby - Rick James - 1981")
         TrackList.Add("Holiday - Madonna - 1983")
         TrackList.Add("Where Do We Go From Here - Trammps - 1974")
         TrackList.Add("Sugar Pie Guy - Joneses - 1974")
@@ -94,7 +92,7 @@ Public Class bestDisco
         TrackList.Add("Rock The Boat - Hues Corporation - 1974")
         TrackList.Add("San Francisco (medley) - Village People - 1977")
         TrackList.Add("I Love Music - O'Jays - 1975")
-        TrackList.Add("Doing It To Death-Fred Wesley & J.B.'s (James Brown) - 1973")
+        TrackList.Add("Doing It To Death - Fred Wesley & J.B.'s (James Brown) - 1973")
         TrackList.Add("You Make Me Feel (Mighty Real) - Sylvester - 1978")
         TrackList.Add("Last Night a D.J. Saved My Life - Indeep - 1982")
         TrackList.Add("La La Peace Song - O.C. Smith - 1973")

@@ -14,8 +14,7 @@ Public Class cls500BestPOP
         Dim best500 As New List(Of String)
 
         ' Every entry ends with a four-digit year, so the last four characters always give the
-        ' year. For example, "Respect - Aretha Franklin - 1967" yields "1967". The spacing around
-        ' separators is not the same in every entry, so trim each part after any split.
+        ' year. For example, "Respect - Aretha Franklin - 1967" yields "1967".
         best500.Add("In The Mood - Glenn Miller - 1939")
 
         best500.Add("White Christmas - Bing Crosby - 1942")
@@ -247,7 +246,7 @@ Public Class cls500BestPOP
 
         best500.Add("All Shook Up - Elvis Presley - 1957")
 
-        best500.Add("Under The Boardwalk - Drifters -  1964")
+        best500.Add("Under The Boardwalk - Drifters - 1964")
 
         best500.Add("Sunshine Of Your Love - Cream - 1967")
 
@@ -352,7 +351,7 @@ Public Class cls500BestPOP
 
         best500.Add("Space Oddity - David Bowie - 1969")
 
-        best500.Add("Mr. Tambourine Man - Byrds  - 1965")
+        best500.Add("Mr. Tambourine Man - Byrds - 1965")
 
         best500.Add("Dancing In The Street - Martha and the Vandellas - 1964")
 
@@ -450,7 +449,7 @@ Public Class cls500BestPOP
 
         best500.Add("Hey Good Lookin' - Hank Williams - 1951")
 
-        best500.Add("Tear The Roof Off The Sucker (Give Up the Funk) - Parliament -1976")
+        best500.Add("Tear The Roof Off The Sucker (Give Up the Funk) - Parliament - 1976")
 
         best500.Add("Flying Home - Lionel Hampton - 1942")
 
@@ -548,7 +547,7 @@ Public Class cls500BestPOP
 
         best500.Add("Killing Me Softly With His Song - Roberta Flack - 1973")
 
-        best500.Add("Nel Blu Dipinto Di Blu (Volare)  Domenico Modugno - 1958")
+        best500.Add("Nel Blu Dipinto Di Blu (Volare) - Domenico Modugno - 1958")
 
         best500.Add("I'll Be Seeing You - Bing Crosby - 1944")
 
@@ -746,7 +745,7 @@ Public Class cls500BestPOP
 
         best500.Add("We Are The World - U.S.A. For Africa - 1985")
 
-        best500.Add("In My Life -  Beatles - 1965")
+        best500.Add("In My Life - Beatles - 1965")
 
         best500.Add("Brown Sugar - Rolling Stones - 1971")
 
@@ -816,7 +815,7 @@ Public Class cls500BestPOP
 
         best500.Add("Pink Panther Theme - Henry Mancini - 1964")
 
-        best500.Add("Goodnight, Irene - Weavers with Gordon Jenkins Orchestra  - 1950")
+        best500.Add("Goodnight, Irene - Weavers with Gordon Jenkins Orchestra - 1950")
 
         best500.Add("Save The Last Dance For Me - Drifters - 1960")
 
@@ -872,7 +871,7 @@ Public Class cls500BestPOP
 
         best500.Add("Turn On Your Love Light - Bobby ""Blue"" Bland - 1961")
 
-        best500.Add("Strange Things Are Happening Every Day - Sister Rosetta Tharpe -1945")
+        best500.Add("Strange Things Are Happening Every Day - Sister Rosetta Tharpe - 1945")
 
         best500.Add("Oye Coma Va - Tito Puente - 1953")
 

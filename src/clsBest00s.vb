@@ -231,7 +231,7 @@ Public Class clsBest00s
         lstsongs00s.Add("Atlas - Battles")
         lstsongs00s.Add("Your Ex-Lover is Dead - Stars")
         lstsongs00s.Add("Chicago - Sufjan Stevens")
-        lstsongs00s.Add("Oxford Comma- Vampire Weekend")
+        lstsongs00s.Add("Oxford Comma - Vampire Weekend")
         lstsongs00s.Add("Technologic - Daft Punk")
 
 

@@ -75,7 +75,7 @@ Public Class clsBest60s
         lstOfSongs.Add("Honky Tonk Women - Rolling Stones")
         lstOfSongs.Add("Bad Moon Rising - Creedence Clearwater Revival")
         ' The title contains a colon, which Windows does not allow in file names.
-        lstOfSongs.Add("Suite: Judy Blue Eyes- Crosby, Stills & Nash")
+        lstOfSongs.Add("Suite: Judy Blue Eyes - Crosby, Stills & Nash")
         lstOfSongs.Add("Stand By Me - Ben E. King")
         lstOfSongs.Add("Revolution - Beatles")
         lstOfSongs.Add("Surfin' USA - Beach Boys")
@@ -284,7 +284,7 @@ Public Class clsBest60s
         lstOfSongs.Add("Chain Of Fools - Aretha Franklin")
         lstOfSongs.Add("Sweet Soul Music - Arthur Conley")
         lstOfSongs.Add("Let's Spend The Night Together - Rolling Stones")
-        lstOfSongs.Add("Groovin' - Young Rascals ")
+        lstOfSongs.Add("Groovin' - Young Rascals")
         lstOfSongs.Add("Along Comes Mary - Association")
         lstOfSongs.Add("Only The Strong Survive - Jerry Butler")
         lstOfSongs.Add("Ob-La-Di, Ob-La-Da - Beatles")

@@ -116,7 +116,7 @@ Public Class clsBestPunkRock
         Rock.Add("Minor Threat - Minor Threat")
         Rock.Add("American Jesus - Bad Religion")
         Rock.Add("Chemical Warefare - Dead Kennedys")
-        Rock.Add("Unity - Operation Ivy ")
+        Rock.Add("Unity - Operation Ivy")
 
         Return Rock
     End Function

@@ -94,7 +94,7 @@ Public Class clsBestRockabilly
         listBestRockabilly.Add("Pink Thunderbird - Gene Vincent and His Blue Caps")
         listBestRockabilly.Add("Sittin' On Top Of The World - Curtis Gordon")
         listBestRockabilly.Add("That Ain't Nothin' But Right - Mac Curtis")
-        listBestRockabilly.Add("Skinny Jim- Eddie Cochran")
+        listBestRockabilly.Add("Skinny Jim - Eddie Cochran")
         listBestRockabilly.Add("Pretty Mama - Marty Robbins")
         listBestRockabilly.Add("Boppin' High School Baby - Don Willis")
         listBestRockabilly.Add("Your Baby Blue Eyes - Johnny Burnette and the Rock 'N' Roll Trio")

@@ -113,7 +113,7 @@ Public Class clsGreatestMetal
         listString.Add("Divine Wings of Tragedy - Symphony X")
         listString.Add("Neon Knights - Black Sabbath")
         listString.Add("Evil - Mercyful Fate")
-        listString.Add("Tornado of Souls- Megadeth")
+        listString.Add("Tornado of Souls - Megadeth")
         listString.Add("Over the Wall - Testament")
         listString.Add("Solitude - Candlemass")
         listString.Add("Nightfall - Blind Guardian")

@@ -77,7 +77,7 @@ Public Class clsMustHave
         MustHaveMusic.Add("Arrested Development - Tennessee (1992)")
         MustHaveMusic.Add("Arthur Alexander - You Better Move On (1961)")
         MustHaveMusic.Add("Arthur Conley - Sweet Soul Music (1967)")
-        MustHaveMusic.Add("Artic Monkeys, The - I Bet You Look Good On The Dancefloor (2005)")
+        MustHaveMusic.Add("Arctic Monkeys, The - I Bet You Look Good On The Dancefloor (2005)")
         MustHaveMusic.Add("A Tribe Called Quest - Award Tour (1993)")
         MustHaveMusic.Add("Average White Band - Pick Up The Pieces (1974)")
         ' The separator between artist and title is " - " with a space on each side. Splitting on
@@ -198,7 +198,7 @@ Public Class clsMustHave
         MustHaveMusic.Add("Bruce Springsteen - Glory Days (1984)")
         MustHaveMusic.Add("Bruce Springsteen - Thunder Road (1975)")
         MustHaveMusic.Add("BT Express - Do It ('Til You're Satisfied) (1974)")
-        MustHaveMusic.Add("Buddy Holly &) The Crickets - Not Fade Away (1957)")
+        MustHaveMusic.Add("(Buddy Holly &) The Crickets - Not Fade Away (1957)")
         ' An artist can open with "(", so a parser cannot treat the first "(" in an entry as the
         ' start of the year.
         MustHaveMusic.Add("(Buddy Holly &) The Crickets - Oh Boy (1957)")
@@ -420,7 +420,7 @@ Public Class clsMustHave
         MustHaveMusic.Add("Fats Domino - I'm Walkin' (1957)")
         MustHaveMusic.Add("Fats Domino - Walkin' To New Orleans (1960)")
         MustHaveMusic.Add("Faye Adams - Shake A Hand (1953)")
-        MustHaveMusic.Add("Five Keys, The -The Glory Of Love (1951)")
+        MustHaveMusic.Add("Five Keys, The - The Glory Of Love (1951)")
         ' "5 Royales, The" sits among the F entries, not with the other names that begin with a
         ' digit. Position in the list does not follow the first character.
         MustHaveMusic.Add("5 Royales, The - Dedicated To The One I Love (1958)")
@@ -528,7 +528,7 @@ Public Class clsMustHave
         MustHaveMusic.Add("Jackie Wilson - Baby Workout (1963)")
         MustHaveMusic.Add("Jackie Wilson - Doggin' Around (1960)")
         MustHaveMusic.Add("Jackie Wilson - Lonely Teardrops (1958)")
-        MustHaveMusic.Add("Jackie Wilson - (Your Love Keeps Lifitng Me) Higher and Higher (1967)")
+        MustHaveMusic.Add("Jackie Wilson - (Your Love Keeps Lifting Me) Higher and Higher (1967)")
         MustHaveMusic.Add("Jack Scott - Goodbye Baby (1958)")
         MustHaveMusic.Add("Jackson 5, The - ABC (1970)")
         MustHaveMusic.Add("Jackson 5, The - I'll Be There (1970)")

@@ -160,7 +160,7 @@ Public Class clsBestFolk
         Music.Add("Get Together - The Youngbloods")
         Music.Add("Eve of Destruction - Barry McGuire")
         Music.Add("Creeque Alley - The Mamas & the Papas")
-        Music.Add("Mellow Yellow- Donovan")
+        Music.Add("Mellow Yellow - Donovan")
         Music.Add("Daydream - The Lovin' Spoonful")
         Music.Add("Needles and Pins - The Searchers")
         Music.Add("Scarborough Fair - Simon & Garfunkel")

@@ -176,9 +176,7 @@ Public Class clsRB_Ballads
         mylist.Add("Could It Be I'm Falling In Love - The Spinners")
         mylist.Add("The Chokin' Kind - Joe Simon")
         mylist.Add("You're So Fine - The Falcons")
-        ' This entry has no space before the hyphen, so only "- " separates title and artist. The
-        ' same holds for two entries further down.
-        mylist.Add("Summertime- Booker T. & The MG's")
+        mylist.Add("Summertime - Booker T. & The MG's")
         mylist.Add("Take My Heart - Kool & The Gang")
         mylist.Add("Devil Or Angel - The Clovers")
         mylist.Add("Diamonds & Pearls - Prince")
@@ -190,9 +188,8 @@ Public Class clsRB_Ballads
         mylist.Add("Have You Seen Her - The Chi-Lites")
         mylist.Add("To Love Somebody - The Chambers Brothers")
         mylist.Add("In The Heat Of The Night - Ray Charles")
-        ' This uses the same unspaced "- " separator as the Summertime entry.
-        mylist.Add("Love Ballad- LTD")
-        mylist.Add("All In My Mind- Maxine Brown")
+        mylist.Add("Love Ballad - LTD")
+        mylist.Add("All In My Mind - Maxine Brown")
         mylist.Add("I Need You So - Ivory Joe Hunter")
         mylist.Add("Ain't No Sunshine - Bill Withers")
 

@@ -1,4 +1,5 @@
 Imports Xunit
+Imports System.Text.RegularExpressions
 
 Public Class QuickPickTests
     ''' <summary>
@@ -50,5 +51,14 @@ Public Class QuickPickTests
             Assert.NotEmpty(lstPicked)
             Assert.Equal(dictOwnLists(strName)()(0), lstPicked(0))
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Each song entry splits on " - " into its title, artist and year, none of them padded.
+    ''' </summary>
+    <Fact>
+    Public Sub EverySongEntrySplitsOnItsSeparator()
+        Dim lstSongs = dictOwnLists.Where(Function(p) p.Key.StartsWith("Songs - ")).SelectMany(Function(p) p.Value.Invoke())
+        Assert.Empty(lstSongs.Where(Function(s) Not s.Contains(" - ") OrElse Regex.IsMatch(s, "\S- |\s-\S|\s\s|^\s|\s$")))
     End Sub
 End Class
