@@ -19,8 +19,8 @@ Public Class GetMP3
     Private NonFormattedTitle As String
 
     ''' <summary>
-    ''' These lists are never cleared. Calling ProcessInitialLink again on the same instance keeps
-    ''' the links and formats from earlier pages, and those can still be picked.
+    ''' FindEachLink clears these lists first, so they hold only the links and formats of the
+    ''' last page read.
     ''' </summary>
     Private linksFound As New List(Of String)     'raw links as found
     Private linksFoundCleaned As New List(Of String)  'cleaned tidy link
@@ -60,8 +60,8 @@ Public Class GetMP3
             If matchCode.Success Then
                 _DisplaySelectedThumb = strYouTubeThumb & matchCode.Value & "/0.jpg" 'load the high quality version (LQ is 1.jpg)
                 _allCodeToParse = strInitialLink
-                ' readHtmlPage catches its own errors and returns them as text, so the thumbnail
-                ' URL is returned here even when the page could not be read.
+                ' readHtmlPage passes its errors on, so a page that could not be read returns
+                ' "Error Getting Source File" from the Catch below.
                 Call readHtmlPage(_allCodeToParse)
                 ProcessInitialLink = _DisplaySelectedThumb
 
@@ -124,7 +124,7 @@ Public Class GetMP3
             End Using
 
             'html pattern to match 
-            Dim rxOLDllMatchString As New Regex("(?s)(<title>)(.*)(</title>)", RegexOptions.None)
+            Dim rxOLDllMatchString As New Regex("(?s)(<title>)(.*?)(</title>)", RegexOptions.None)
             Dim mchoDLL As Match = rxOLDllMatchString.Match(strYTExamineCode)
             Dim strOLDllMatchString As String = mchoDLL.Groups(2).Value
 
@@ -174,7 +174,7 @@ Public Class GetMP3
             readHtmlPage = SourceMatch.ToString
 
         Catch ex As Exception
-            Return ex.Message.ToString
+            Throw
         End Try
 
     End Function
@@ -219,13 +219,18 @@ Public Class GetMP3
         Try
 
             Dim arbitraryLimit As Integer = 20
-            ' The array has 21 slots (indices 0 to 20). A page with 22 or more link matches throws
-            ' in the loop below, and the Catch returns "Error Getting Source Links".
+            ' The array starts with 21 slots (indices 0 to 20) and is sized below to the matches.
             Dim arrStringLinks(arbitraryLimit) As String
 
             'match for muddy link, pull out each one that matches our pat and store into our array
             Dim rxSplitHtmlGetEachLink As New Regex("url=http.+?&itag=\d+,")
             Dim rxSplitHtmlGetEachLinkMatch As MatchCollection = rxSplitHtmlGetEachLink.Matches(strInputHtml) 'find all matches
+            ReDim arrStringLinks(rxSplitHtmlGetEachLinkMatch.Count - 1)
+
+            'only this page's links and formats are picked from
+            linksFound.Clear()
+            linksFoundCleaned.Clear()
+            FormatsFound.Clear()
 
             'fill our media array
             For counter As Integer = 0 To rxSplitHtmlGetEachLinkMatch.Count - 1

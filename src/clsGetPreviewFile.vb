@@ -12,9 +12,8 @@ Imports System.ComponentModel
 
 ''' <summary>
 ''' Builds a thumbnail address from a video link, downloads the page and fills the title, format and
-''' download-link properties. The link and format lists are instance fields that nothing here
-''' clears, so a second ProcessInitialLink call on the same instance adds to the entries already
-''' found.
+''' download-link properties. FindEachLink clears the link and format lists first, so they hold
+''' only the entries of the last page read.
 ''' </summary>
 Public Class clsGetPreviewFile
     Implements INotifyPropertyChanged
@@ -61,8 +60,7 @@ Public Class clsGetPreviewFile
 
     ''' <summary>
     ''' Downloads the page and sets _FileFormattedTitle, _NonFormattedTitle, MP3FileNameFromSource,
-    ''' _SelectedFormat and _DownloadLink. Any exception is caught and its message is returned
-    ''' instead, so callers get a string whether the call worked or not.
+    ''' _SelectedFormat and _DownloadLink. Any exception is passed on to the caller.
     ''' </summary>
     Public Function readHtmlPage(ByVal strAllCodeToParseASString As String) As String
         Try
@@ -95,7 +93,7 @@ Public Class clsGetPreviewFile
             End Using
 
             'this Regex find the title 
-            FindHtmlTitle = New Regex("(?s)(<title>)(.*)(</title>)", RegexOptions.None)
+            FindHtmlTitle = New Regex("(?s)(<title>)(.*?)(</title>)", RegexOptions.None)
             theTitle = FindHtmlTitle.Match(StrAllCodeAsString)
             getAllParsedHtmlString = theTitle.Groups(2).Value
             actualFileName = getAllParsedHtmlString
@@ -139,9 +137,8 @@ Public Class clsGetPreviewFile
             'Get download link
             Return m.ToString
         Catch ex As Exception
-            ' The message comes back in place of the flashvars text. The properties set before the
-            ' failure keep their new values.
-            Return ex.Message.ToString
+            ' The properties set before the failure keep their new values.
+            Throw
         End Try
     End Function
 
@@ -166,6 +163,10 @@ Public Class clsGetPreviewFile
         Dim CleanedUrl As String
         FindAllLinks = New Regex("url=http.+?&itag=\d+,")
         FindAllFormats = FindAllLinks.Matches(strInputHtml)
+        ReDim arrayLinks(FindAllFormats.Count - 1)
+        linksFound.Clear()
+        linksFoundCleaned.Clear()
+        FormatsFound.Clear()
         For i = 0 To FindAllFormats.Count - 1
 
             arrayLinks(i) = FindAllFormats(i).Value

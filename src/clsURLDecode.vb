@@ -15,10 +15,6 @@ Public Class clsURLDecode
             strStringToDecode = Regex.Replace(strStringToDecode, "%22", Chr(34))
             strStringToDecode = Regex.Replace(strStringToDecode, "%23", "#")
             strStringToDecode = Regex.Replace(strStringToDecode, "%24", "$")
-            ' %25 becomes % before the later codes run, so those codes act as a second pass.
-            ' "%2561" turns into "%61" here and then into "a" further down, whereas "%2520" stays
-            ' "%20" because %20 was handled earlier.
-            strStringToDecode = Regex.Replace(strStringToDecode, "%25", "%")
             strStringToDecode = Regex.Replace(strStringToDecode, "%26", "&")
             strStringToDecode = Regex.Replace(strStringToDecode, "%27", "'")
             strStringToDecode = Regex.Replace(strStringToDecode, "%28", "(")
@@ -90,6 +86,8 @@ Public Class clsURLDecode
             strStringToDecode = Regex.Replace(strStringToDecode, "%78", "x")
             strStringToDecode = Regex.Replace(strStringToDecode, "%79", "y")
             strStringToDecode = Regex.Replace(strStringToDecode, "%7A", "z")
+            ' %25 becomes % last, so "%2561" gives "%61" and no code is decoded twice in one pass.
+            strStringToDecode = Regex.Replace(strStringToDecode, "%25", "%")
             Return strStringToDecode
         Catch ex As Exception
             ' On failure, such as a Nothing input, no exception escapes. The return is whatever

@@ -58,6 +58,7 @@ Public Class ucEditMusic
 
             ' Only the first performer is shown, and saving writes the box back as a one-item
             ' list, so any further performers are dropped on save.
+            txtucEditMusicArtists.Text = ""
             Dim count2 As Integer = 0
             For Each artist As [String] In tags.Tag.Performers
                 txtucEditMusicArtists.Text &= artist
@@ -71,6 +72,7 @@ Public Class ucEditMusic
             ' A file with no year shows "0".
             txtucEditMusicYear.Text = tags.Tag.Year.ToString()
 
+            txtucEditMusicAlbumArtists.Text = ""
             Dim count As Integer = 0
             For Each albumArtist As [String] In tags.Tag.AlbumArtists
                 txtucEditMusicAlbumArtists.Text &= albumArtist
@@ -96,9 +98,8 @@ Public Class ucEditMusic
             TagLib.Id3v2.Tag.DefaultVersion = 3
             TagLib.Id3v2.Tag.ForceDefaultVersion = True
 
-            ' This is a case-sensitive substring test, so ".Mp3" is rejected and any path
-            ' containing ".mp3" is accepted.
-            If lblSongPath.Content.ToString.Contains(".mp3") Or lblSongPath.Content.ToString.Contains(".MP3") Then
+            ' Any path that ends in .mp3, in any case, is accepted.
+            If lblSongPath.Content.ToString.EndsWith(".mp3", StringComparison.OrdinalIgnoreCase) Then
                 TagLib.Id3v2.Tag.DefaultVersion = 3
                 TagLib.Id3v2.Tag.ForceDefaultVersion = True
 

@@ -105,10 +105,10 @@ Partial Public Class ucPreview
             textBlockucPreviewDownload.Visibility = Visibility.Collapsed
             textBlockMP3AddedToQueFromPreview.Visibility = Visibility.Visible
 
-            ' The link and title come from the main window's current selection, not from the
-            ' preview itself.
-            Dim MP3LINK As String = DirectCast(objMainWindow.lstMusicDisplay.SelectedValue, Bing).URL
-            Dim MP3TITLE As String = DirectCast(objMainWindow.lstMusicDisplay.SelectedValue, Bing).Title
+            ' The link and title are the ones this preview was opened with, whatever the main
+            ' window's list shows now.
+            Dim MP3LINK As String = modPropertyPasser.SourcePreviewLink
+            Dim MP3TITLE As String = modPropertyPasser.SourcePreviewTitle
 
             'PASS TO CONVERTER VB FILE
             SourceFileToConvert = MP3LINK

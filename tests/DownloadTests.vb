@@ -53,4 +53,17 @@ Public Class DownloadTests
         Dim strSecond As String = Assert.Single(Directory.GetFiles(modWorkingFolders.DOWNLOADPATH), Function(f) Not f.EndsWith(MP3TITLE & ".mp3"))
         Assert.Matches("^" & MP3TITLE & "\d{6}\.mp3$", Path.GetFileName(strSecond))
     End Sub
+
+    <Fact>
+    Public Sub ASecondPageFetchedByTheSameObjectDownloadsItsOwnLink()
+        Dim strVideo As String = New clsBingPager().Search(VideoSiteFixture.TITLE)(0).URL
+        Dim strOther As String = strVideo.Replace("watch", "videoplayback") & "&other=1&type=video/mp4"
+        Dim objGetMP3 As New GetMP3
+        objGetMP3.ProcessInitialLink(strVideo)
+        Using New PageServer(PageServer.ManyLinks(strOther))
+            objGetMP3.ProcessInitialLink(PageServer.URL)
+        End Using
+        Assert.Equal(strOther, objGetMP3._DownloadLink)
+        Assert.True(File.Exists(Path.Combine(modWorkingFolders.TOPROCESSPATH, "ManyLinks.MP4")))
+    End Sub
 End Class

@@ -1,3 +1,4 @@
+Imports System.Net
 Imports Xunit
 
 <Collection("VideoSite")>
@@ -11,11 +12,20 @@ Public Class PreviewTests
         Assert.Equal("MP4", objPreviewFile._SelectedFormat)
         Assert.Equal(VideoSiteFixture.PREFIX & "videoplayback?v=" & strId & "&type=video/mp4", objPreviewFile._DownloadLink)
         Assert.Equal("TestTuneAlpha42", objPreviewFile._FileFormattedTitle)
+
+        ' a second page read by the same object gives its own link, from any number of links
+        Using New PageServer(PageServer.ManyLinks("http://127.0.0.1:8788/other&type=video/mp4"))
+            SourcePreviewLink = PageServer.URL
+            objPreviewFile.ProcessInitialLink()
+        End Using
+        Assert.Equal("http://127.0.0.1:8788/other&type=video/mp4", objPreviewFile._DownloadLink)
     End Sub
 
     <Fact>
-    Public Sub PreviewOfALinkWithNoVideoIdFindsNoImage()
+    Public Sub PreviewOfALinkWithNoVideoIdOrNoPageFails()
         SourcePreviewLink = VideoSiteFixture.PREFIX & "watch"
         Assert.Equal("Image Not Found", New clsGetPreviewFile().ProcessInitialLink())
+        SourcePreviewLink = VideoSiteFixture.PREFIX & "watch?v=00"
+        Assert.Throws(Of WebException)(Function() New clsGetPreviewFile().ProcessInitialLink())
     End Sub
 End Class
