@@ -163,7 +163,6 @@ Public Class GetMP3
             'match pattern of data that contians our links ~ 
             Dim rxSourcePattern As New Regex("(flashvars=).*(allowscriptaccess)", RegexOptions.None)
             Dim SourceMatch As Match = rxSourcePattern.Match(strYTExamineCode)
-            Dim tmpString As String = SourceMatch.Value.ToString()
 
             Call FindEachLink(strYTExamineCode)
 
@@ -253,7 +252,6 @@ Public Class GetMP3
                     'get extension
                     Dim FormatsFoundMatch As Match = rxFindAllFormatsStrings.Match(linksFound(counter))
                     Dim itemFormat As String = FormatsFoundMatch.Value
-                    Dim sFormat As String = FormatsFoundMatch.Value
 
                     'store our links
                     FormatsFound.Add(itemFormat)
@@ -272,8 +270,7 @@ Public Class GetMP3
 
             End If
 
-            Dim _dummyText As String = ""
-            FindEachLink = _dummyText
+            FindEachLink = ""
 
         Catch ex As Exception
             Return "Error Getting Source Links"

@@ -59,7 +59,6 @@ Public Class clsConvertToMP3
         Try
             Dim strSourceFileName As String = strFileToConvertMP3
             Dim strSourcePath As String = System.IO.Path.Combine(modWorkingFolders.TOPROCESSPATH, strSourceFileName)
-            Dim homeMADE As String = strSourcePath
             Dim conv As String
             Dim strTargetPath As String
             Dim strNewMP3FileName As String
@@ -103,8 +102,6 @@ Public Class clsConvertToMP3
             processMP3.StartInfo.RedirectStandardOutput = False
             processMP3.Start()
 
-            Dim vr As Boolean = processMP3.Responding
-
             ' Blocks until ffmpeg ends; the move below needs the finished file.
             processMP3.WaitForExit()
             processMP3.Close()
@@ -123,7 +120,7 @@ Public Class clsConvertToMP3
             modPropertyPasser.MP3FinalPath = strTargetPath
 
             'Call Screen shot function
-            screenshot(homeMADE)
+            screenshot(strSourcePath)
 
         Catch ex As Exception
             ' Errors are shown and swallowed, so callers cannot tell whether conversion succeeded.

@@ -45,7 +45,7 @@ Public Class clsGetPreviewFile
             _allCodeToParse = InitialLink
             ' The page is read before the thumbnail is returned, so the title, format and link
             ' properties are already set when this function returns.
-            Dim HtmlPageResults = readHtmlPage(_allCodeToParse)
+            readHtmlPage(_allCodeToParse)
             Return _DisplaySelectedThumb
         Else
             Return "Image Not Found"
@@ -67,8 +67,6 @@ Public Class clsGetPreviewFile
             'Read the page to find the title for the Mp3 title tag.
             'Get html code for youtube page and find the Page Title
             Dim AllCodeToParse As String = strAllCodeToParseASString
-            Dim PageTitleToReturn As String
-            Dim actualFileName As String
             Dim theTitle As Match
             Dim xtraJunkInTitleRegex As Regex
             Dim renamedInternetLink As String
@@ -96,7 +94,6 @@ Public Class clsGetPreviewFile
             FindHtmlTitle = New Regex("(?s)(<title>)(.*?)(</title>)", RegexOptions.None)
             theTitle = FindHtmlTitle.Match(StrAllCodeAsString)
             getAllParsedHtmlString = theTitle.Groups(2).Value
-            actualFileName = getAllParsedHtmlString
 
             'strip non-word characters from title
             xtraJunkInTitleRegex = New Regex("(\W)")
@@ -105,7 +102,7 @@ Public Class clsGetPreviewFile
             LenOfStr = 70
             ' Every non-word character is removed, including spaces and hyphens. Example: "My Song
             ' - YouTube" becomes "MySongYouTube".
-            replacedTitle = xtraJunkInTitleRegex.Replace(actualFileName, "")
+            replacedTitle = xtraJunkInTitleRegex.Replace(getAllParsedHtmlString, "")
             ' The title is cut to 70 characters before "YouTube" is removed below, so the result
             ' can be shorter than 70.
             If replacedTitle.Length > LenOfStr Then replacedTitle = replacedTitle.Substring(0, LenOfStr)
@@ -129,7 +126,6 @@ Public Class clsGetPreviewFile
             ' "allowscriptaccess" on that line. With no match, m.Value is an empty string.
             py = New Regex("(flashvars=).*(allowscriptaccess)")
             m = py.Match(subMatch)
-            PageTitleToReturn = m.Value.ToString
             FindEachLink(subMatch)
 
             'Set the mp3Title in modPropertyPasser
@@ -151,12 +147,9 @@ Public Class clsGetPreviewFile
     ''' format. It always returns an empty string.
     ''' </summary>
     Private Function FindEachLink(ByVal strInputHtml As String) As String
-        Dim AllQualities As String
         Dim FindAllLinks As Regex
         Dim FindAllFormats As MatchCollection
         Dim arrayLinks(20) As String
-        Dim SingleLinkString As String
-        Dim TrimmedUrl As String
         Dim cleanersubstring As Regex
         Dim msubstring As Match
         Dim FormatFound As String
@@ -186,7 +179,6 @@ Public Class clsGetPreviewFile
 
                 msubstring = cleanersubstring.Match(linksFound(i))
                 FormatFound = msubstring.Value
-                TrimmedUrl = msubstring.Value
                 FormatsFound.Add(FormatFound)
                 'Now strip link of trailing quote and format 
                 CleanedUrl = Regex.Replace(linksFound(i), "(""&itag=\d+|""&itag=\d+,)", "")
@@ -198,8 +190,7 @@ Public Class clsGetPreviewFile
             Call GetFormatToUse()
         End If
 
-        AllQualities = ""
-        Return AllQualities
+        Return ""
     End Function
 
     ''' <summary>

@@ -24,7 +24,6 @@ Public Class clsURLDecode
             strStringToDecode = Regex.Replace(strStringToDecode, "%2B", "+")
             strStringToDecode = Regex.Replace(strStringToDecode, "%2C", ",")
             strStringToDecode = Regex.Replace(strStringToDecode, "%2D", "-")
-            strStringToDecode = Regex.Replace(strStringToDecode, "%2D", "-")
             strStringToDecode = Regex.Replace(strStringToDecode, "%2E", ".")
             strStringToDecode = Regex.Replace(strStringToDecode, "%2F", "/")
             strStringToDecode = Regex.Replace(strStringToDecode, "%30", "0")

@@ -19,16 +19,13 @@ Public Class ucEditMusic
                 txtucEditMusicYear.Text = ""
 
                 Dim extractFilenames = TryCast(e.Data.GetData(DataFormats.FileDrop, True), String())
-                Dim theString As [String] = extractFilenames.ToString
 
                 stackEditMP3Inputs.Visibility = Windows.Visibility.Visible
                 imgFileEditedOK.Visibility = Windows.Visibility.Hidden
                 textblockMp3TagsChanged.Visibility = Windows.Visibility.Hidden
                 imgDropMP3ToEdit.Visibility = Windows.Visibility.Hidden
 
-                For Each extractFilename As [String] In extractFilenames
-
-                    Dim extractFileOct As New ListBoxItem
+                For Each extractFilename As String In extractFilenames
 
                     btnucEditMusicDoneEditing.IsEnabled = True
                     tagMp3FromUC(extractFilename)
@@ -49,18 +46,13 @@ Public Class ucEditMusic
             TagLib.Id3v2.Tag.ForceDefaultVersion = True
 
             Dim tags As TagLib.File = TagLib.File.Create(strMp3ToEditPath)
-            Dim artists() As String = tags.Tag.Performers
-            Dim albumArtists() As String = tags.Tag.AlbumArtists
-            Dim album As String = tags.Tag.Album
-            Dim title As String = tags.Tag.Title
-
-            txtucEditMusicTitle.Text = title
+            txtucEditMusicTitle.Text = tags.Tag.Title
 
             ' Only the first performer is shown, and saving writes the box back as a one-item
             ' list, so any further performers are dropped on save.
             txtucEditMusicArtists.Text = ""
             Dim count2 As Integer = 0
-            For Each artist As [String] In tags.Tag.Performers
+            For Each artist As String In tags.Tag.Performers
                 txtucEditMusicArtists.Text &= artist
                 count2 += 1
                 If count2 = 1 Then
@@ -74,7 +66,7 @@ Public Class ucEditMusic
 
             txtucEditMusicAlbumArtists.Text = ""
             Dim count As Integer = 0
-            For Each albumArtist As [String] In tags.Tag.AlbumArtists
+            For Each albumArtist As String In tags.Tag.AlbumArtists
                 txtucEditMusicAlbumArtists.Text &= albumArtist
                 count += 1
                 If count = 1 Then
@@ -94,7 +86,6 @@ Public Class ucEditMusic
 
     Private Sub btnucEditMusicDoneEditing_Click(sender As Object, e As RoutedEventArgs) Handles btnucEditMusicDoneEditing.Click
         Try
-            Dim MWindow As MainWindow = TryCast(Application.Current.MainWindow, MainWindow)
             TagLib.Id3v2.Tag.DefaultVersion = 3
             TagLib.Id3v2.Tag.ForceDefaultVersion = True
 
