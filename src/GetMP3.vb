@@ -105,7 +105,7 @@ Public Class GetMP3
         Try
 
             '             create new string for evaluation ~ 
-            Dim strProcessedYouTubeCode As String
+            Dim strProcessedTitle As String
             Dim strYouTubeCompleteURL As String = strAllCodeToParseASString
 
             'get webpage title dispose and close webclient ~
@@ -124,12 +124,12 @@ Public Class GetMP3
             End Using
 
             'html pattern to match 
-            Dim rxOLDllMatchString As New Regex("(?s)(<title>)(.*?)(</title>)", RegexOptions.None)
-            Dim mchoDLL As Match = rxOLDllMatchString.Match(strYTExamineCode)
-            Dim strOLDllMatchString As String = mchoDLL.Groups(2).Value
+            Dim rxPageTitle As New Regex("(?s)(<title>)(.*?)(</title>)", RegexOptions.None)
+            Dim mchPageTitle As Match = rxPageTitle.Match(strYTExamineCode)
+            Dim strPageTitle As String = mchPageTitle.Groups(2).Value
 
             'First title line format to evaluate and set
-            strProcessedYouTubeCode = strOLDllMatchString
+            strProcessedTitle = strPageTitle
 
             'replace illegal chars to create a title for the file
             Dim rxCleanForFilename As Regex = New Regex("(\W)")
@@ -138,18 +138,18 @@ Public Class GetMP3
             Dim arbitraryLimit As Integer = 70 'if the string is really long it looks untidy in the textbox
             ' \W removes spaces and punctuation but keeps letters, digits and underscores. In .NET
             ' that includes non-ASCII letters.
-            strProcessedYouTubeCode = rxCleanForFilename.Replace(strProcessedYouTubeCode, "")
-            If strProcessedYouTubeCode.Length > arbitraryLimit Then
-                strProcessedYouTubeCode = strProcessedYouTubeCode.Substring(0, arbitraryLimit)
+            strProcessedTitle = rxCleanForFilename.Replace(strProcessedTitle, "")
+            If strProcessedTitle.Length > arbitraryLimit Then
+                strProcessedTitle = strProcessedTitle.Substring(0, arbitraryLimit)
             End If
 
             'lets at least create a filname ( < 6)
-            If strProcessedYouTubeCode.Length > 6 Then
-                _FileFormattedTitle = Regex.Replace(strProcessedYouTubeCode, "YouTube", "")
+            If strProcessedTitle.Length > 6 Then
+                _FileFormattedTitle = Regex.Replace(strProcessedTitle, "YouTube", "")
             End If
 
             'raw title set and exposed
-            _NonFormattedTitle = strOLDllMatchString
+            _NonFormattedTitle = strPageTitle
 
             'decode the source found, this bit is very important
             Dim objSourceDeCoder As New clsURLDecode
@@ -257,12 +257,12 @@ Public Class GetMP3
                     FormatsFound.Add(itemFormat)
 
                     'cleanup each url here by replacing the extensions
-                    Dim rxReCleanLinks As String = Regex.Replace(linksFound(counter), "(""&itag=\d+|""&itag=\d+,)", "") 'cleanup part 2
-                    rxReCleanLinks = Regex.Replace(rxReCleanLinks, ",$", "") 'cleanup part 3
-                    rxReCleanLinks = Regex.Replace(rxReCleanLinks, "&itag=\d+$", "") 'cleanup part 4
+                    Dim strCleanLink As String = Regex.Replace(linksFound(counter), "(""&itag=\d+|""&itag=\d+,)", "") 'cleanup part 2
+                    strCleanLink = Regex.Replace(strCleanLink, ",$", "") 'cleanup part 3
+                    strCleanLink = Regex.Replace(strCleanLink, "&itag=\d+$", "") 'cleanup part 4
 
                     'add clean url to our list
-                    Call AddCleanedLinks(rxReCleanLinks)
+                    Call AddCleanedLinks(strCleanLink)
                 Next
 
                 'GetFormatToUse contains the "best quality format first downwards to get downloadlink"

@@ -134,12 +134,12 @@ Public Class clsConvertToMP3
             Dim strSourceFileName As String = strFileToConvertMP3
             Dim strSourcePath As String = System.IO.Path.Combine(modWorkingFolders.TOPROCESSPATH, strSourceFileName)
             ' -ss seeks 21 seconds in and -vframes 1 writes a single frame, scaled to 300x300.
-            Dim Dim_Pos As String = " -ss 0:00:21.000 -vframes 1 -s 300x300 "
+            Dim strFrameOptions As String = " -ss 0:00:21.000 -vframes 1 -s 300x300 "
             Dim strNewJpegFileName As String
             Dim screen As String
 
             strNewJpegFileName = System.IO.Path.Combine(modWorkingFolders.MP3PATH, strSourceFileName & ".jpg")
-            screen = " -i " & Chr(34) & (strSourcePath & Chr(34) & Dim_Pos & Chr(34) & strNewJpegFileName & Chr(34))
+            screen = " -i " & Chr(34) & (strSourcePath & Chr(34) & strFrameOptions & Chr(34) & strNewJpegFileName & Chr(34))
 
             Dim processScreenShot As New Process
             processScreenShot.StartInfo.FileName = System.IO.Path.Combine(modWorkingFolders.FFMPEGPATH, "ffmpeg.exe")

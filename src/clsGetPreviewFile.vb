@@ -69,17 +69,17 @@ Public Class clsGetPreviewFile
             Dim AllCodeToParse As String = strAllCodeToParseASString
             Dim theTitle As Match
             Dim xtraJunkInTitleRegex As Regex
-            Dim renamedInternetLink As String
-            Dim m As Match
+            Dim TitleWithoutSiteName As String
+            Dim SourceMatch As Match
             Dim FindHtmlTitle As Regex
             Dim StrAllCodeAsString As String
-            Dim getAllParsedHtmlString As String
+            Dim PageTitle As String
             Dim response As WebResponse
             Dim replacedTitle As String
             Dim LenOfStr As Integer
-            Dim clsHtmlEncoder As clsURLDecode
-            Dim subMatch As String
-            Dim py As Regex
+            Dim objSourceDeCoder As clsURLDecode
+            Dim DecodedPage As String
+            Dim rxSourcePattern As Regex
 
             'Create text reader that grabs all the html code
             Dim WebGetHtmlStringRequest = WebRequest.Create(AllCodeToParse)
@@ -93,7 +93,7 @@ Public Class clsGetPreviewFile
             'this Regex find the title 
             FindHtmlTitle = New Regex("(?s)(<title>)(.*?)(</title>)", RegexOptions.None)
             theTitle = FindHtmlTitle.Match(StrAllCodeAsString)
-            getAllParsedHtmlString = theTitle.Groups(2).Value
+            PageTitle = theTitle.Groups(2).Value
 
             'strip non-word characters from title
             xtraJunkInTitleRegex = New Regex("(\W)")
@@ -102,36 +102,36 @@ Public Class clsGetPreviewFile
             LenOfStr = 70
             ' Every non-word character is removed, including spaces and hyphens. Example: "My Song
             ' - YouTube" becomes "MySongYouTube".
-            replacedTitle = xtraJunkInTitleRegex.Replace(getAllParsedHtmlString, "")
+            replacedTitle = xtraJunkInTitleRegex.Replace(PageTitle, "")
             ' The title is cut to 70 characters before "YouTube" is removed below, so the result
             ' can be shorter than 70.
             If replacedTitle.Length > LenOfStr Then replacedTitle = replacedTitle.Substring(0, LenOfStr)
             ' When 6 or fewer characters remain, _FileFormattedTitle is not set and keeps any
             ' earlier value. With the example above, the result is "MySong".
             If replacedTitle.Length > 6 Then
-                renamedInternetLink = Regex.Replace(replacedTitle, "YouTube", "")
-                _FileFormattedTitle = renamedInternetLink
+                TitleWithoutSiteName = Regex.Replace(replacedTitle, "YouTube", "")
+                _FileFormattedTitle = TitleWithoutSiteName
             End If
 
-            _NonFormattedTitle = getAllParsedHtmlString
-            clsHtmlEncoder = New clsURLDecode()
+            _NonFormattedTitle = PageTitle
+            objSourceDeCoder = New clsURLDecode()
 
             ' The second pass works on the output of the first. The flashvars and url= patterns
             ' below search this twice-decoded text, not the raw page.
-            subMatch = clsHtmlEncoder.DecodeString(StrAllCodeAsString)
-            subMatch = clsHtmlEncoder.DecodeString(subMatch)
+            DecodedPage = objSourceDeCoder.DecodeString(StrAllCodeAsString)
+            DecodedPage = objSourceDeCoder.DecodeString(DecodedPage)
 
 
             ' Without Singleline the match stays on one line. It is greedy, so it runs to the last
-            ' "allowscriptaccess" on that line. With no match, m.Value is an empty string.
-            py = New Regex("(flashvars=).*(allowscriptaccess)")
-            m = py.Match(subMatch)
-            FindEachLink(subMatch)
+            ' "allowscriptaccess" on that line. With no match, SourceMatch.Value is an empty string.
+            rxSourcePattern = New Regex("(flashvars=).*(allowscriptaccess)")
+            SourceMatch = rxSourcePattern.Match(DecodedPage)
+            FindEachLink(DecodedPage)
 
             'Set the mp3Title in modPropertyPasser
-            MP3FileNameFromSource = m.ToString
+            MP3FileNameFromSource = SourceMatch.ToString
             'Get download link
-            Return m.ToString
+            Return SourceMatch.ToString
         Catch ex As Exception
             ' The properties set before the failure keep their new values.
             Throw
@@ -148,21 +148,21 @@ Public Class clsGetPreviewFile
     ''' </summary>
     Private Function FindEachLink(ByVal strInputHtml As String) As String
         Dim FindAllLinks As Regex
-        Dim FindAllFormats As MatchCollection
+        Dim FoundLinks As MatchCollection
         Dim arrayLinks(20) As String
-        Dim cleanersubstring As Regex
-        Dim msubstring As Match
+        Dim FindFormat As Regex
+        Dim FormatMatch As Match
         Dim FormatFound As String
         Dim CleanedUrl As String
         FindAllLinks = New Regex("url=http.+?&itag=\d+,")
-        FindAllFormats = FindAllLinks.Matches(strInputHtml)
-        ReDim arrayLinks(FindAllFormats.Count - 1)
+        FoundLinks = FindAllLinks.Matches(strInputHtml)
+        ReDim arrayLinks(FoundLinks.Count - 1)
         linksFound.Clear()
         linksFoundCleaned.Clear()
         FormatsFound.Clear()
-        For i = 0 To FindAllFormats.Count - 1
+        For i = 0 To FoundLinks.Count - 1
 
-            arrayLinks(i) = FindAllFormats(i).Value
+            arrayLinks(i) = FoundLinks(i).Value
             arrayLinks(i) = Regex.Replace(arrayLinks(i), "url=", "")
             linksFound.Add(arrayLinks(i))
 
@@ -170,15 +170,15 @@ Public Class clsGetPreviewFile
 
         ' The first alternative matches at the '&'. For the example above, FormatFound is
         ' "&itag=18" without the comma, and GetFormatToUse compares it as an exact string.
-        cleanersubstring = New Regex("&itag=\d+|""&itag=\d+|""&itag=\d+,|&itag=\d+,")
+        FindFormat = New Regex("&itag=\d+|""&itag=\d+|""&itag=\d+,|&itag=\d+,")
         If linksFound.Count > 0 Then
 
             ' The loop walks backward, so FormatsFound and linksFoundCleaned are in reverse page
             ' order. List.Find later returns the last matching link on the page.
             For i = linksFound.Count - 1 To 0 Step -1
 
-                msubstring = cleanersubstring.Match(linksFound(i))
-                FormatFound = msubstring.Value
+                FormatMatch = FindFormat.Match(linksFound(i))
+                FormatFound = FormatMatch.Value
                 FormatsFound.Add(FormatFound)
                 'Now strip link of trailing quote and format 
                 CleanedUrl = Regex.Replace(linksFound(i), "(""&itag=\d+|""&itag=\d+,)", "")
