@@ -217,9 +217,8 @@ Public Class GetMP3
     Private Function FindEachLink(ByVal strInputHtml As String) As String
         Try
 
-            Dim arbitraryLimit As Integer = 20
-            ' The array starts with 21 slots (indices 0 to 20) and is sized below to the matches.
-            Dim arrStringLinks(arbitraryLimit) As String
+            ' The array is sized below to the matches.
+            Dim arrStringLinks() As String
 
             'match for muddy link, pull out each one that matches our pat and store into our array
             Dim rxSplitHtmlGetEachLink As New Regex("url=http.+?&itag=\d+,")

@@ -149,7 +149,7 @@ Public Class clsGetPreviewFile
     Private Function FindEachLink(ByVal strInputHtml As String) As String
         Dim FindAllLinks As Regex
         Dim FoundLinks As MatchCollection
-        Dim arrayLinks(20) As String
+        Dim arrayLinks() As String
         Dim FindFormat As Regex
         Dim FormatMatch As Match
         Dim FormatFound As String
